@@ -1,6 +1,5 @@
 ' Runs the add-in's commands through the host example, as a user types them.
 Imports System.IO
-Imports System.Windows.Forms
 Imports Autodesk.AutoCAD.DatabaseServices
 Imports NUnit.Framework
 
