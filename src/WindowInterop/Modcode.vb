@@ -33,11 +33,11 @@ Module FormLauncher
     ''' <summary>
     ''' Returns nonzero only when Windows actually brings the window forward.
     ''' </summary>
-    Public Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As Integer) As Long 'SetForegroundWindow 实现窗体前置
+    Public Declare Function SetForegroundWindow Lib "user32" (ByVal hWnd As Integer) As Integer 'SetForegroundWindow 实现窗体前置
 
-    Public Declare Function ShowWindow Lib "user32" (ByVal as1 As Long, ByVal as2 As Long) As Long
+    Public Declare Function ShowWindow Lib "user32" (ByVal as1 As Integer, ByVal as2 As Integer) As Integer
 
-    Public Declare Function SetFocus Lib "user32" (ByVal hWnd As Long) As Long
+    Public Declare Function SetFocus Lib "user32" (ByVal hWnd As Integer) As Integer
     ''' <summary>
     ''' Either argument may be Nothing to match any class or any title; 0 means no window matched.
     ''' </summary>
@@ -48,11 +48,11 @@ Module FormLauncher
     ''' The wFlags value decides whether X, Y, cx and cy are applied or ignored, so a call can
     ''' reorder a window without moving or resizing it.
     ''' </summary>
-    Public Declare Function SetWindowPos Lib "user32" (ByVal hWnd As Long, _
-                                                       ByVal hWndInsertAfter As Long, _
-                                                       ByVal X As Long, ByVal Y As Long, _
-                                                       ByVal cx As Long, ByVal cy As Long, _
-                                                       ByVal wFlags As Long) As Long '用于设置cad窗口为最前
+    Public Declare Function SetWindowPos Lib "user32" (ByVal hWnd As Integer, _
+                                                       ByVal hWndInsertAfter As Integer, _
+                                                       ByVal X As Integer, ByVal Y As Integer, _
+                                                       ByVal cx As Integer, ByVal cy As Integer, _
+                                                       ByVal wFlags As Integer) As Integer '用于设置cad窗口为最前
 
     ''' <summary>
     ''' The call waits until the target window has processed the message; the meaning of the return
@@ -61,13 +61,13 @@ Module FormLauncher
     Public Declare Function SendMessageA Lib "user32" (ByVal hWnd As Integer, _
                                                        ByVal Msg As Integer, _
                                                        ByVal wParam As Integer, _
-                                                       ByVal lParam As Integer) As Long
+                                                       ByVal lParam As Integer) As Integer
 
 
     ''' <summary>
     ''' Only affects windows attached to the calling thread's message queue.
     ''' </summary>
-    Public Declare Function SetActiveWindow Lib "user32.dll" (ByVal hWnd As Long) As Long '设置当前窗口到另一窗口
+    Public Declare Function SetActiveWindow Lib "user32.dll" (ByVal hWnd As Integer) As Integer '设置当前窗口到另一窗口
 
 
     ''' <summary>
@@ -80,18 +80,18 @@ Module FormLauncher
     ''' A return above 32 means the file was handed to the shell; 32 or less is an error code.
     ''' </summary>
     Public Declare Function ShellExecuteA Lib "Shell32.dll" _
-        (ByVal Hwnd As Long, _
+        (ByVal Hwnd As Integer, _
          ByVal lpOperation As String, _
          ByVal lpFile As String, _
          ByVal lpParameters As String, _
          ByVal lpDirectory As String, _
-         ByVal nShowCmd As Long) As Long
+         ByVal nShowCmd As Integer) As Integer
 
     ''' <summary>
     ''' A nonzero bFailIfExists makes the copy fail when the target exists, while 0 overwrites it; a
     ''' nonzero return means success.
     ''' </summary>
-    Public Declare Function CopyFileA Lib "kernel32" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Long) As Long
+    Public Declare Function CopyFileA Lib "kernel32" (ByVal lpExistingFileName As String, ByVal lpNewFileName As String, ByVal bFailIfExists As Integer) As Integer
 
 
     ''' <summary>
