@@ -42,7 +42,7 @@ Public Class Tests
         RunSettings(Sub(form)
                         defaults = form.XSourceList.Text & " " & form.TypeList.Text & " " & form.SegmentTwoList4.Text
                         form.XSourceList.Text = "150"
-                        form.kdsting01.Text = "图名"
+                        form.kdstring01.Text = "图名"
                         form.kdlayer.Text = "BT2"
                         form.SegmentOneList4.Text = "45"
                         form.Button1.PerformClick()

@@ -24,7 +24,7 @@ Partial Class Form12
         Me.YSourceList = New System.Windows.Forms.ListBox
         Me.XTargetList = New System.Windows.Forms.ListBox
         Me.YTargetList = New System.Windows.Forms.ListBox
-        Me.kdsting01 = New System.Windows.Forms.ListBox
+        Me.kdstring01 = New System.Windows.Forms.ListBox
         Me.ExtractList = New System.Windows.Forms.ListBox
         Me.kdscount = New System.Windows.Forms.ListBox
         Me.Button1 = New System.Windows.Forms.Button
@@ -80,15 +80,15 @@ Partial Class Form12
         Me.YTargetList.Size = New System.Drawing.Size(83, 88)
         Me.YTargetList.TabIndex = 7
         '
-        'kdsting01
+        'kdstring01
         '
-        Me.kdsting01.FormattingEnabled = True
-        Me.kdsting01.ItemHeight = 12
-        Me.kdsting01.Items.AddRange(New Object() {"项目号", "工程名称", "图名", "图号"})
-        Me.kdsting01.Location = New System.Drawing.Point(241, 264)
-        Me.kdsting01.Name = "kdsting01"
-        Me.kdsting01.Size = New System.Drawing.Size(83, 52)
-        Me.kdsting01.TabIndex = 7
+        Me.kdstring01.FormattingEnabled = True
+        Me.kdstring01.ItemHeight = 12
+        Me.kdstring01.Items.AddRange(New Object() {"项目号", "工程名称", "图名", "图号"})
+        Me.kdstring01.Location = New System.Drawing.Point(241, 264)
+        Me.kdstring01.Name = "kdstring01"
+        Me.kdstring01.Size = New System.Drawing.Size(83, 52)
+        Me.kdstring01.TabIndex = 7
         '
         'ExtractList
         '
@@ -237,7 +237,7 @@ Partial Class Form12
         Me.Controls.Add(Me.TypeList)
         Me.Controls.Add(Me.kdscount)
         Me.Controls.Add(Me.ExtractList)
-        Me.Controls.Add(Me.kdsting01)
+        Me.Controls.Add(Me.kdstring01)
         Me.Controls.Add(Me.YTargetList)
         Me.Controls.Add(Me.YSourceList)
         Me.Controls.Add(Me.XTargetList)
@@ -251,7 +251,7 @@ Partial Class Form12
     Friend WithEvents YSourceList As System.Windows.Forms.ListBox
     Friend WithEvents XTargetList As System.Windows.Forms.ListBox
     Friend WithEvents YTargetList As System.Windows.Forms.ListBox
-    Friend WithEvents kdsting01 As System.Windows.Forms.ListBox
+    Friend WithEvents kdstring01 As System.Windows.Forms.ListBox
     Friend WithEvents ExtractList As System.Windows.Forms.ListBox
     Friend WithEvents kdscount As System.Windows.Forms.ListBox
     Friend WithEvents Button1 As System.Windows.Forms.Button

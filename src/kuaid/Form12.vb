@@ -20,7 +20,7 @@ Public Class Form12
         YSourceList.Text = "100"
         XTargetList.Text = "12000"
         YTargetList.Text = "12000"
-        kdsting01.Text = "图号"
+        kdstring01.Text = "图号"
         ExtractList.Text = "属性"
         kdscount.Text = "21"
         TypeList.Text = "单点方式输出"
@@ -44,7 +44,7 @@ Public Class Form12
         kuaid.kdy01 = YSourceList.Text
         kuaid.kdx02 = XTargetList.Text
         kuaid.kdy02 = YTargetList.Text
-        kuaid.kdstring01 = kdsting01.Text
+        kuaid.kdstring01 = kdstring01.Text
         kuaid.kdstring02 = ExtractList.Text
         kuaid.kdscount = kdscount.Text
         ' Only this exact single-point text gives 2; the layer-mode entry or any other text gives
