@@ -7,7 +7,7 @@ Imports Autodesk.AutoCAD.EditorInput
 Imports Autodesk.AutoCAD.Geometry
 Namespace kuaid
 Public Class Form12
-    Private Sub Form12_Load(ByVal o As Object, ByVal s As System.EventArgs) Handles MyBase.Load
+    Private Sub Form12_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -15,7 +15,7 @@ Public Class Form12
     ''' This runs on every activation, not only the first, so giving focus back to the dialog resets
     ''' any earlier picks to these defaults.
     ''' </summary>
-    Private Sub Form12_Activated(ByVal o As Object, ByVal s As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form12_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         XSourceList.Text = "100"
         YSourceList.Text = "100"
         XTargetList.Text = "12000"
@@ -39,7 +39,7 @@ Public Class Form12
     ''' Each setting is read from its list's current Text, so a list the user left untouched passes
     ''' on its activation default.
     ''' </summary>
-    Private Sub Button1_Click(ByVal o As System.Object, ByVal s As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         kuaid.kdx01 = XSourceList.Text
         kuaid.kdy01 = YSourceList.Text
         kuaid.kdx02 = XTargetList.Text
